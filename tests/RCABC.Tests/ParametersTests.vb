@@ -1,0 +1,19 @@
+Public Class ParametersTests
+    <Fact>
+    Sub Typing_the_section_and_materials_computes_the_derived_values()
+        Ui.Run(Sub()
+                   Dim s = Ui.Fresh()
+                   Ui.FillRectangle(s)
+                   Assert.Equal("14,17", s.TextBox_fcd.Text)
+                   Assert.Equal("0,0020", s.TextBox_ec0.Text)
+                   Assert.Equal("0,0035", s.TextBox_ecu.Text)
+                   Assert.Equal("391,30", s.TextBox_fy.Text)
+                   Assert.Equal("0,0020", s.TextBox_eyd.Text)
+                   Assert.Equal("2.676", s.TextBox_Nu.Text)
+                   Assert.Equal("0", s.TextBox_Nsd.Text)
+                   Assert.Equal("250,00", s.TextBox_polo.Text)
+                   Assert.Equal(20, s.Chart_legami.Series("Series_Punti_A").Points.Count)
+                   Assert.Equal(14.17, s.Chart_legami.Series("Series_Punti_A").Points.Max(Function(p) p.YValues(0)), 2)
+               End Sub)
+    End Sub
+End Class
