@@ -156,7 +156,7 @@ Partial Public Class Solutore
         End If
     End Sub
 
-    Private Sub TextBox_p_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub TextBox_p_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox_p.KeyDown
         If e.KeyCode = Keys.Decimal Then
             If trad = 1 Then
                 MsgBox("Sono permessi solo numeri interi")
@@ -446,7 +446,7 @@ Partial Public Class Solutore
         End If
     End Sub
 
-    Private Sub TextBox_p_TextChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub TextBox_p_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_p.TextChanged
         If Me.TextBox_p.Text <> "" Then
             Me.TextBox_p.BackColor = Color.White
         End If

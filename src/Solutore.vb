@@ -46,11 +46,11 @@ Partial Public Class Solutore
     Public sez_T As Integer
     Public sez_circolare As Integer 'variabile relativa alla sezione circolare
     ''' <summary>
-    ''' Both DataSet fields stay Nothing until something assigns them, so reading any of their
-    ''' tables before that raises a NullReferenceException.
+    ''' Both DataSets are created with the form, empty; create_database and the M-N handler add
+    ''' their tables on first use.
     ''' </summary>
-    Public database As System.Data.DataSet 'gestione database restituito in input
-    Public dominio As System.Data.DataSet 'gestione database restituito in input
+    Public database As New System.Data.DataSet 'gestione database restituito in input
+    Public dominio As New System.Data.DataSet 'gestione database restituito in input
     'variabili caratteristiche della geometria
     Public utilizzo As Boolean
     Public utilizzo_dominio As Boolean

@@ -77,7 +77,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Property
     End Class
 
+    ''' <summary>A part of a chart whose changes redraw the chart that holds it.</summary>
+    Public MustInherit Class ChartElement
+        Friend Owner As Chart
+
+        Protected Sub SetValue(Of T)(ByRef field As T, value As T)
+            field = value
+            If Owner IsNot Nothing Then Owner.Invalidate()
+        End Sub
+    End Class
+
     Public MustInherit Class ChartNamedElement
+        Inherits ChartElement
         Public Property Name As String
     End Class
 
@@ -98,6 +109,8 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class Axis
+        Inherits ChartElement
+        Private min As Double = Double.NaN, max As Double = Double.NaN, stepValue As Double = Double.NaN
         Public Property ArrowStyle As AxisArrowStyle
         Public Property Crossing As Double = Double.NaN
         Public Property InterlacedColor As Color
@@ -108,9 +121,30 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property MinorGrid As New Grid() With {.Enabled = False}
         Public Property MajorTickMark As New TickMark()
         Public Property MinorTickMark As New TickMark() With {.Enabled = False}
-        Public Property Minimum As Double = Double.NaN
-        Public Property Maximum As Double = Double.NaN
-        Public Property Interval As Double = Double.NaN
+        Public Property Minimum As Double
+            Get
+                Return min
+            End Get
+            Set(value As Double)
+                SetValue(min, value)
+            End Set
+        End Property
+        Public Property Maximum As Double
+            Get
+                Return max
+            End Get
+            Set(value As Double)
+                SetValue(max, value)
+            End Set
+        End Property
+        Public Property Interval As Double
+            Get
+                Return stepValue
+            End Get
+            Set(value As Double)
+                SetValue(stepValue, value)
+            End Set
+        End Property
         Public Property TextOrientation As TextOrientation
         Public Property Title As String = ""
         Public Property TitleFont As Font = New Font("Microsoft Sans Serif", 8)
@@ -146,7 +180,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property AxisX As New Axis()
         Public Property AxisY As New Axis()
         Public Property Position As New ElementPosition()
-        Public Property Visible As Boolean = True
+        Private shown As Boolean = True
+        Public Property Visible As Boolean
+            Get
+                Return shown
+            End Get
+            Set(value As Boolean)
+                SetValue(shown, value)
+            End Set
+        End Property
     End Class
 
     Public Class Legend
@@ -161,11 +203,18 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class DataPointCollection
         Inherits List(Of DataPoint)
+        Friend Owner As Chart
 
         Public Function AddXY(xValue As Object, ParamArray yValue As Object()) As Integer
             Add(New DataPoint With {.XValue = Convert.ToDouble(xValue), .YValues = Array.ConvertAll(yValue, Function(v) Convert.ToDouble(v))})
+            If Owner IsNot Nothing Then Owner.Invalidate()
             Return Count - 1
         End Function
+
+        Public Overloads Sub Clear()
+            MyBase.Clear()
+            If Owner IsNot Nothing Then Owner.Invalidate()
+        End Sub
     End Class
 
     Public Class Series
@@ -214,7 +263,16 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Public Property BorderlineColor As Color = Color.Black
         Public Property BorderlineDashStyle As ChartDashStyle
+        Private source As Object
         Public Property DataSource As Object
+            Get
+                Return source
+            End Get
+            Set(value As Object)
+                source = value
+                Invalidate()
+            End Set
+        End Property
         Public ReadOnly Property ChartAreas As New NamedCollection(Of ChartArea)()
         Public ReadOnly Property Legends As New NamedCollection(Of Legend)()
         Public ReadOnly Property Series As New NamedCollection(Of Series)()
@@ -227,7 +285,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
+        ''' <summary>From here on, changes to the areas and series redraw the chart.</summary>
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            For Each a As ChartArea In ChartAreas
+                a.Owner = Me
+                a.AxisX.Owner = Me
+                a.AxisY.Owner = Me
+            Next
+            For Each s As Series In Series
+                s.Owner = Me
+                s.Points.Owner = Me
+            Next
         End Sub
 
         ''' <summary>Writes the drawn chart to a file in the given format.</summary>
