@@ -6,7 +6,7 @@ Imports System.Reflection
 ''' save dialogs that the program opens are answered by a timer on that thread: each message is
 ''' kept in Messages and closed, and a save dialog gets the file name set in SaveAs.
 ''' </summary>
-Public Module Ui
+Friend Module Ui
     Public Marshal As Control
     Public ReadOnly Messages As New List(Of String)
     Public SaveAs As String
@@ -35,12 +35,24 @@ Public Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
+    ''' <summary>The program's default form instances, as its own code names them.</summary>
+    ReadOnly Property Forms As RC_ABC.My.MyProject.MyForms
+        Get
+            Return RC_ABC.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Raises a control's event the way a user's key or click does, through its On... method.</summary>
+    Sub Raise(target As Control, method As String, args As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
     ''' <summary>Closes every window of the program and shows a new Solutore, loaded as at start.</summary>
     Function Fresh() As RC_ABC.Solutore
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Close()
         Next
-        Dim s As RC_ABC.Solutore = RC_ABC.My.MyProject.Forms.Solutore
+        Dim s As RC_ABC.Solutore = Forms.Solutore
         s.Show()
         Return s
     End Function
