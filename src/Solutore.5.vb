@@ -187,7 +187,7 @@ Partial Public Class Solutore
             Me.TextBox_R_H.BackColor = Color.White
         End If
 
-        H = TextBox_R_H.Text
+        If IsNumeric(TextBox_R_H.Text) Then H = TextBox_R_H.Text
 
         If CheckBox_polo.Checked = False Then
             Polo = H / 2
@@ -265,7 +265,7 @@ Partial Public Class Solutore
             Me.TextBox_T_Hg.BackColor = Color.White
         End If
 
-        Hg = TextBox_T_Hg.Text
+        If IsNumeric(TextBox_T_Hg.Text) Then Hg = TextBox_T_Hg.Text
 
         If CheckBox_polo.Checked = False Then
             Polo = Hg / 2
