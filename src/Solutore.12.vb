@@ -59,6 +59,9 @@ Partial Public Class Solutore
     Private Sub Button_view_mn_Click(sender As System.Object, e As System.EventArgs) Handles Button_view_mn.Click
         If utilizzo_dominio Then
             With View_Point_MN
+                ' Shown before binding, as View_Point_MX is: Mono rebuilds the columns of a grid
+                ' bound before its form is first shown, losing the settings below.
+                .Show()
                 .DataGridView_dominio.DataSource = dominio.Tables("M-N")
                 .DataGridView_dominio.Columns("id").Visible = True
                 .DataGridView_dominio.Columns("N").Visible = True
@@ -108,8 +111,6 @@ Partial Public Class Solutore
                 .DataGridView_dominio.Columns("N").DefaultCellStyle.Format = "0.00"
                 .DataGridView_dominio.Columns("M").DefaultCellStyle.Format = "0.00"
                 .DataGridView_dominio.Columns("χ").DefaultCellStyle.Format = "0.000E-00"
-
-                .Show()
             End With
         End If
     End Sub

@@ -84,4 +84,25 @@ Public Class DomainTests
                    Next
                End Sub)
     End Sub
+    <Fact>
+    Sub Save_image_and_view_points_of_the_domain()
+        Ui.Run(Sub()
+                   Dim s = Ui.Fresh()
+                   Ui.FillRectangle(s)
+                   Dim t = Domain(s)
+                   Dim file = Path.Combine(Path.GetTempPath(), "rcabc-mn-" & Guid.NewGuid().ToString("N") & ".jpg")
+                   Ui.SaveAs = file
+                   s.Button_salva_diagramma_mn.PerformClick()
+                   Using img As New Bitmap(file)
+                       Assert.Equal(Imaging.ImageFormat.Jpeg.Guid, img.RawFormat.Guid)
+                       Assert.Equal(s.Chart_M_N.Size, img.Size)
+                   End Using
+                   s.Button_view_mn.PerformClick()
+                   Dim v = Forms.View_Point_MN
+                   Assert.True(v.Visible)
+                   Assert.Same(t, v.DataGridView_dominio.DataSource)
+                   Assert.Equal({"id", "N", "M", "χ"}, v.DataGridView_dominio.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).Select(Function(c) c.Name))
+                   Assert.Equal("N [kN]", v.DataGridView_dominio.Columns("N").HeaderText)
+               End Sub)
+    End Sub
 End Class
