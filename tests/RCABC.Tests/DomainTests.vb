@@ -51,7 +51,7 @@ Public Class DomainTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
                    Dim t = Domain(s)
-                   Ui.SaveAs = Path.Combine(Path.GetTempPath(), "rcabc-mn-" & Guid.NewGuid().ToString("N") & ".txt")
+                   Ui.SaveAs = Ui.TempFile(".txt")
                    Dim file = Ui.SaveAs
                    s.Button_esporta_punti_mn_txt.PerformClick()
                    Dim lines = IO.File.ReadAllLines(file)
@@ -67,7 +67,7 @@ Public Class DomainTests
                    Ui.FillRectangle(s)
                    Dim t = Domain(s)
                    For Each kind In {1, 2}
-                       Ui.SaveAs = Path.Combine(Path.GetTempPath(), "rcabc-mn-" & Guid.NewGuid().ToString("N") & If(kind = 1, ".xlsx", ".xls"))
+                       Ui.SaveAs = Ui.TempFile(If(kind = 1, ".xlsx", ".xls"))
                        Ui.SaveFilter = kind
                        Dim file = Ui.SaveAs
                        s.Button_esporta_punti_mn_xls.PerformClick()
@@ -90,7 +90,7 @@ Public Class DomainTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
                    Dim t = Domain(s)
-                   Dim file = Path.Combine(Path.GetTempPath(), "rcabc-mn-" & Guid.NewGuid().ToString("N") & ".jpg")
+                   Dim file = Ui.TempFile(".jpg")
                    Ui.SaveAs = file
                    s.Button_salva_diagramma_mn.PerformClick()
                    Using img As New Bitmap(file)

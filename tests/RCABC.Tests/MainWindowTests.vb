@@ -1,13 +1,8 @@
-Imports System.IO
 
 Public Class MainWindowTests
-    Private Shared Function TempFile(ext As String) As String
-        Return Path.Combine(Path.GetTempPath(), "rcabc-" & Guid.NewGuid().ToString("N") & ext)
-    End Function
-
     <Fact>
     Sub Save_new_and_open_restore_the_project_also_from_the_command_line()
-        Dim file = TempFile(".dmx")
+        Dim file = Ui.TempFile(".dmx")
         Ui.Run(Sub()
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s, "0,2")

@@ -118,7 +118,7 @@ Public Class MomentCurvatureTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
                    Dim rows = Diagram(s)
-                   Dim file = Path.Combine(Path.GetTempPath(), "rcabc-mx-" & Guid.NewGuid().ToString("N") & ".txt")
+                   Dim file = Ui.TempFile(".txt")
                    Ui.SaveAs = file
                    s.Button_esporta_punti_mx_txt.PerformClick()
                    Dim lines = IO.File.ReadAllLines(file)
@@ -135,7 +135,7 @@ Public Class MomentCurvatureTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
                    Dim rows = Diagram(s)
-                   Dim file = Path.Combine(Path.GetTempPath(), "rcabc-mx-" & Guid.NewGuid().ToString("N") & ".xlsx")
+                   Dim file = Ui.TempFile(".xlsx")
                    Ui.SaveAs = file
                    s.Button_esporta_punti_mx_xls.PerformClick()
                    Using fs = IO.File.OpenRead(file)
@@ -154,7 +154,7 @@ Public Class MomentCurvatureTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
                    Diagram(s)
-                   Dim file = Path.Combine(Path.GetTempPath(), "rcabc-mx-" & Guid.NewGuid().ToString("N") & ".jpg")
+                   Dim file = Ui.TempFile(".jpg")
                    Ui.SaveAs = file
                    s.Button_salva_diagramma_mx.PerformClick()
                    Assert.Equal({&HFF, &HD8}, IO.File.ReadAllBytes(file).Take(2).Select(Function(x) CInt(x)))

@@ -1,5 +1,4 @@
 Imports System.Diagnostics
-Imports System.IO
 
 ''' <summary>
 ''' The program's own start (My.Application with Solutore as main form) in a process of its own,

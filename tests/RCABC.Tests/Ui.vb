@@ -16,7 +16,6 @@ Friend Module Ui
     Sub Begin()
         Marshal = New Control()
         Marshal.CreateControl()
-        Dim h = Marshal.Handle
         answerer = New Timer() With {.Interval = 100}
         answerer.Start()
     End Sub
@@ -34,6 +33,11 @@ Friend Module Ui
             End Sub))
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
+
+    ''' <summary>A new file name in the temporary folder with the given extension.</summary>
+    Function TempFile(ext As String) As String
+        Return IO.Path.Combine(IO.Path.GetTempPath(), "rcabc-" & Guid.NewGuid().ToString("N") & ext)
+    End Function
 
     ''' <summary>The program's default form instances, as its own code names them.</summary>
     ReadOnly Property Forms As RC_ABC.My.MyProject.MyForms
