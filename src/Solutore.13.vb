@@ -10,8 +10,8 @@ Partial Public Class Solutore
     ''' <summary>
     ''' Moment-curvature diagram. The top-fibre strain εc goes from eps0 to ec0 in TextBox_pe steps,
     ''' then from ec0 to epsm in TextBox_pp steps; for each εc the neutral-axis depth x balancing Nsd
-    ''' is found by bisection and the row of the "M-X" table is written. The first point, at eps0, is
-    ''' the uniform strain (χ = 0). Laws and sign rules are those of the M-N domain.
+    ''' is found from the previous row's depth and the row of the "M-X" table is written. The first
+    ''' point, at eps0, is the uniform strain (χ = 0). Laws and sign rules are those of the M-N domain.
     ''' </summary>
     Private Sub Button_disegna_diagramma_mx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_disegna_diagramma_mx.Click
         Dim verifica As Integer
@@ -76,7 +76,7 @@ Partial Public Class Solutore
                 If i = 0 Then
                     x = Double.PositiveInfinity
                 Else
-                    x = asse_neutro(eps_c, Htot)
+                    x = asse_neutro(eps_c, Htot, x)
                     ' Nessuna posizione dell'asse neutro equilibra Nsd: il diagramma finisce qui.
                     If Double.IsNaN(x) Then Exit For
                 End If
@@ -129,20 +129,25 @@ Partial Public Class Solutore
     End Function
 
     ''' <summary>
-    ''' Neutral-axis depth balancing Nsd for the top-fibre strain eps_c: starting from an axis far
-    ''' below the section (almost uniform strain) the depth is halved until Nint drops below Nsd, then
-    ''' bisected. NaN when no depth balances Nsd.
+    ''' Neutral-axis depth balancing Nsd for the top-fibre strain eps_c: starting from the previous
+    ''' row's depth x_prec (at most an axis far below the section) the depth moves in 2 % steps to the
+    ''' nearest change of sign of Nint - Nsd, so the curve stays on its branch, then is bisected. NaN
+    ''' when no depth balances Nsd.
     ''' </summary>
-    Private Function asse_neutro(ByVal eps_c As Double, ByVal Htot As Double) As Double
-        Dim x_a As Double = 1000 * Htot
-        If stato_sezione(eps_c, x_a, Htot)(42) < Nsd Then Return Double.NaN
+    Private Function asse_neutro(ByVal eps_c As Double, ByVal Htot As Double, ByVal x_prec As Double) As Double
+        Dim x_a As Double = Math.Min(x_prec, 1000 * Htot)
         Dim x_b As Double = x_a
-        Do
-            x_b = x_b / 2
-            If x_b < Htot * 0.000001 Then Return Double.NaN
-            If stato_sezione(eps_c, x_b, Htot)(42) < Nsd Then Exit Do
-            x_a = x_b
-        Loop
+        If stato_sezione(eps_c, x_a, Htot)(42) < Nsd Then
+            Do
+                x_b = x_a : x_a = x_a / 0.98
+                If x_a > 1000 * Htot Then Return Double.NaN
+            Loop While stato_sezione(eps_c, x_a, Htot)(42) < Nsd
+        Else
+            Do
+                x_a = x_b : x_b = x_b * 0.98
+                If x_b < Htot * 0.000001 Then Return Double.NaN
+            Loop Until stato_sezione(eps_c, x_b, Htot)(42) < Nsd
+        End If
         For iterazione As Integer = 1 To 100
             Dim x_m As Double = (x_a + x_b) / 2
             If stato_sezione(eps_c, x_m, Htot)(42) < Nsd Then x_b = x_m Else x_a = x_m

@@ -105,7 +105,6 @@ Partial Public Class Solutore
         End If
 
 
-        ' This mirrors sigma_s2, but here negative strain is the buckling side.
         If esi1 > 0 Then
             If Math.Abs(esi1) > eyd Then
                 sigma_s1 = fy
@@ -141,7 +140,7 @@ Partial Public Class Solutore
         End If
 
         Ns2 = sigma_s2 * Asl / 1000
-        Ns = sigma_s1 * Ail / 1000
+        Ns = sigma_s2 * Ail / 1000
 
         'equilibrio alla traslazione con calcolo di ec0
         If sez_rettangolare = 1 Then

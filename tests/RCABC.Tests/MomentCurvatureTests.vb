@@ -68,6 +68,13 @@ Public Class MomentCurvatureTests
                    Diagram(s)
                    Assert.NotEqual("Unavailable", s.TextBox_mcr.Text)
                    Assert.Equal("Unavailable", s.TextBox_my.Text)
+                   ' slender bars (λ 50): the lower bars buckle in compression like the upper ones
+                   s.TextBox_snellezza.Text = "50"
+                   s.TextBox_load_ratio.Text = "0,75"
+                   rows = Diagram(s)
+                   Assert.InRange(s.eps0, 0.00152, 0.00154)
+                   Assert.InRange(rows.Count, 250, 400)
+                   AssertBalanced(rows)
                End Sub)
     End Sub
 
@@ -77,14 +84,14 @@ Public Class MomentCurvatureTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
                    s.TabControl_geometria.SelectedTab = s.TabPage_T
-                   s.TextBox_T_Bg.Text = "600"
+                   s.TextBox_T_Bg.Text = "800"
                    s.TextBox_T_Bp.Text = "300"
-                   s.TextBox_T_Hg.Text = "500"
+                   s.TextBox_T_Hg.Text = "600"
                    s.TextBox_T_Hp.Text = "150"
                    s.TextBox_T_cs.Text = "40"
                    s.TextBox_T_ci.Text = "40"
                    s.TextBox_T_Asl.Text = "402"
-                   s.TextBox_T_Ail.Text = "1005"
+                   s.TextBox_T_Ail.Text = "1256"
                    Dim rows = Diagram(s)
                    AssertBalanced(rows)
                    Assert.All(rows, Sub(r) Assert.Equal(CDbl(r("Cc")), CDbl(r("Cc_S")) + CDbl(r("Cc_I")), 9))
@@ -92,7 +99,9 @@ Public Class MomentCurvatureTests
                    Assert.Contains(rows, Function(r) CDbl(r("Cc_I")) > 0 AndAlso CDbl(r("ψc_I")) > 0)
                    Assert.All(rows, Sub(r) Assert.Equal(0.0, CDbl(r("ψc"))))
                    Dim uncracked = rows(1)
-                   Assert.InRange(CDbl(uncracked("x")), 150, 500)
+                   Assert.InRange(CDbl(uncracked("x")), 150, 600)
+                   ' past yielding the curve stays on the branch with the lower bars intact
+                   Assert.All(rows.SkipWhile(Function(r) CDbl(r("εil")) < s.eyd), Sub(r) Assert.True(CDbl(r("M")) > 250 AndAlso CDbl(r("χ")) < 0.00012))
                    Dim Mmax = rows.Max(Function(r) CDbl(r("M")))
                    Dim domain = DomainMomentAtZeroAxialForce(s)
                    Assert.InRange(Mmax, domain * 0.97, domain * 1.03)
