@@ -51,9 +51,9 @@ Partial Public Class Solutore
             Dim j As Integer
             If sez_rettangolare = 1 Then
                 ' Lower-bar strains below are taken at depth hu from the top fibre.
-                hu = H - cs 'distanza fibre
+                hu = H - ci 'distanza fibre
             ElseIf sez_T = 1 Then
-                hu = Hg - cs
+                hu = Hg - ci
             End If
             'In questa parte di codice si definisce l'approccio utilizzato
             Approccio = ""
@@ -157,6 +157,7 @@ Partial Public Class Solutore
             ' The second pass mirrors the section: top and bottom bar areas and covers are
             ' swapped, and the pole is reflected as H − polo. The same top-compression formulas
             ' then give the branch of opposite sign, which is why its moments are stored negated.
+            ' A T is turned upside down as well: widths Bg/Bp swapped, flange depth Hg − Hp.
             ' These fields still hold the swapped values when the routine ends.
             For reiterazione = 1 To 2
                 If reiterazione = 2 Then
@@ -165,6 +166,7 @@ Partial Public Class Solutore
                         Ail = TextBox_R_Asl.Text
                         cs = TextBox_R_ci.Text
                         ci = TextBox_R_cs.Text
+                        hu = H - ci
                         ' VB converts both text values to Double before subtracting, so Polo keeps
                         ' being measured from the bottom fibre of the mirrored section.
                         Polo = TextBox_R_H.Text - TextBox_polo.Text
@@ -173,6 +175,10 @@ Partial Public Class Solutore
                         Ail = TextBox_T_Asl.Text
                         cs = TextBox_T_ci.Text
                         ci = TextBox_T_cs.Text
+                        hu = Hg - ci
+                        Bg = TextBox_T_Bp.Text
+                        Bp = TextBox_T_Bg.Text
+                        Hp = TextBox_T_Hg.Text - TextBox_T_Hp.Text
                         Polo = TextBox_T_Hg.Text - TextBox_polo.Text
                     End If
 
@@ -214,10 +220,10 @@ Partial Public Class Solutore
                                 End If
                             Else
                                 ' Mirror of the first pass. Step 1 restarts from 100·H; about H is
-                                ' reached after limite1 large steps, then small steps of H/limite1
+                                ' reached after limite2 large steps, then small steps of H/limite1
                                 ' go toward the top fibre.
                                 If lambda_po = 1 Then ksi_ytmax = 100 * H
-                                If lambda_po <= limite1 Then 'quando si esaurisce il primo intervallo
+                                If lambda_po <= limite2 Then 'quando si esaurisce il primo intervallo
                                     ksi_ytmax = ksi_ytmax - (100 * H - H) / limite2
                                 Else
                                     ksi_ytmax = ksi_ytmax - H / limite1
@@ -234,7 +240,7 @@ Partial Public Class Solutore
                                 End If
                             Else
                                 If lambda_po = 1 Then ksi_ytmax = 100 * Hg
-                                If lambda_po <= limite1 Then 'quando si esaurisce il primo intervallo
+                                If lambda_po <= limite2 Then 'quando si esaurisce il primo intervallo
                                     ksi_ytmax = ksi_ytmax - (100 * Hg - Hg) / limite2
                                 Else
                                     ksi_ytmax = ksi_ytmax - Hg / limite1
@@ -359,7 +365,7 @@ Partial Public Class Solutore
                                         If epsil > -esd Then
                                             sil = -fy
                                         Else
-                                            sil = -(tau_bu + (fy - tau_bu) * Math.Exp(-parametro_alfa * ((epsil / esd) - 1)))
+                                            sil = -(tau_bu + (fy - tau_bu) * Math.Exp(-parametro_alfa * ((Math.Abs(epsil) / esd) - 1)))
                                         End If
                                     Else
                                         sil = 0
@@ -794,7 +800,7 @@ Trazione_1:
                             bSid = Polo - ci
 
                             bSci = Polo - ksibetapi_T * (Hg - ksi_ytmax)
-                            bSciP = Polo - ksibetapip * (Hp - ksi_ytmax) - Hp
+                            bSciP = Polo - ksibetapip * (Hp - ksi_ytmax) - (Hg - Hp)
                             Nrd1 = Rcc + Rss + Rsi + Rci
                             Mrd1 = (RccT * bSedT + RccP * bSedP + Rss * bSsd - Rsi * bSid - RciT * bSci - RciP * bSciP) / 1000.0#
                         End If
@@ -1072,7 +1078,7 @@ conv:
                                                         If epsil > -esd Then
                                                             sil = -fy
                                                         Else
-                                                            sil = -(tau_bu + (fy - tau_bu) * Math.Exp(-parametro_alfa * ((epsil / esd) - 1)))
+                                                            sil = -(tau_bu + (fy - tau_bu) * Math.Exp(-parametro_alfa * ((Math.Abs(epsil) / esd) - 1)))
                                                         End If
                                                     Else
                                                         sil = 0
@@ -1516,7 +1522,7 @@ Trazione_2:
                                         bSid = Polo - ci
 
                                         bSci = Polo - ksibetapi_T * (Hg - ksi_ytmax)
-                                        bSciP = Polo - ksibetapip * (Hp - ksi_ytmax) - Hp
+                                        bSciP = Polo - ksibetapip * (Hp - ksi_ytmax) - (Hg - Hp)
                                         Nrd1 = Rcc + Rss + Rsi + Rci
                                         Mrd1 = (RccT * bSedT + RccP * bSedP + Rss * bSsd - Rsi * bSid - RciT * bSci - RciP * bSciP) / 1000.0#
 
@@ -1552,13 +1558,12 @@ Ultimo:
                                     ' No curvature is recorded for the closing point.
                                     k_ett = 0
                                     If sez_rettangolare = 1 Then
-                                        ' Closing point at Nu uses the bars alone, both yielding
-                                        ' in compression. For the first pass this is the
-                                        ' pure-tension moment Mrd_0 with its sign reversed; N·mm
-                                        ' divided by 1e6 gives kNm.
-                                        Mrd0 = (Asl * fy * (H - Polo - cs) - Ail * fy * (Polo - ci)) / 1000000
+                                        ' Closing point at Nu: the concrete uniformly at fcd (its
+                                        ' moment about the pole) and both bars yielding in
+                                        ' compression; N·mm divided by 1e6 gives kNm.
+                                        Mrd0 = (Asl * fy * (H - Polo - cs) - Ail * fy * (Polo - ci) + b * H * fcd * (H / 2 - Polo)) / 1000000
                                     ElseIf sez_T = 1 Then
-                                        Mrd0 = (Asl * fy * (Hg - Polo - cs) - Ail * fy * (Polo - ci)) / 1000000
+                                        Mrd0 = (Asl * fy * (Hg - Polo - cs) - Ail * fy * (Polo - ci) + Bg * Hp * fcd * (Hg - Polo - Hp / 2) + Bp * (Hg - Hp) * fcd * ((Hg - Hp) / 2 - Polo)) / 1000000
                                     End If
 
 

@@ -10,6 +10,16 @@ Public Class DomainTests
         Return s.dominio.Tables("M-N")
     End Function
 
+    ''' <summary>M where the branch of the given sign crosses the axial force n, between two rows.</summary>
+    Private Shared Function MomentAt(t As DataTable, n As Double, sign As Integer) As Double
+        Dim d = t.Rows.Cast(Of DataRow).ToList()
+        For i = 1 To d.Count - 1
+            Dim n0 As Double = d(i - 1)("N"), n1 As Double = d(i)("N"), m0 As Double = d(i - 1)("M"), m1 As Double = d(i)("M")
+            If (n0 - n) * (n1 - n) <= 0 AndAlso n0 <> n1 AndAlso Math.Sign(m0) = sign AndAlso Math.Sign(m1) = sign Then Return m0 + (n - n0) / (n1 - n0) * (m1 - m0)
+        Next
+        Return Double.NaN
+    End Function
+
     <Fact>
     Sub Draw_MN_computes_the_closed_domain_from_pure_tension_to_Nu()
         Ui.Run(Sub()
@@ -29,6 +39,57 @@ Public Class DomainTests
                    s.Button_visualizza_mn.PerformClick()
                    Dim p = s.Chart_M_N.Series("Series_M_N").Points.Single()
                    Assert.Equal({500, 120.5}, {p.XValue, p.YValues(0)})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Draw_MN_of_a_rectangle_takes_covers_odd_point_counts_and_slender_bars()
+        Ui.Run(Sub()
+                   Dim s = Ui.Fresh()
+                   Ui.FillRectangle(s)
+                   s.TextBox_p.Text = "50"
+                   Dim even = MomentAt(Domain(s), 0, -1)
+                   s.TextBox_p.Text = "51"
+                   Assert.Equal(even, MomentAt(Domain(s), 0, -1), 0)
+                   Assert.InRange(even, -70, -68.5)
+                   s.TextBox_p.Text = "200"
+                   s.TextBox_R_cs.Text = "30"
+                   s.TextBox_R_ci.Text = "60"
+                   Assert.Equal(212.9, MomentAt(Domain(s), 1000, 1), 0)
+                   s.TextBox_R_cs.Text = "40"
+                   s.TextBox_R_ci.Text = "40"
+                   ' λ 20: the compressed lower bars soften below fyd, so no point passes Nu
+                   s.TextBox_snellezza.Text = "20"
+                   Dim t = Domain(s)
+                   Assert.InRange(t.Rows.Cast(Of DataRow).Max(Function(r) CDbl(r("N"))), 2620, CDbl(s.TextBox_Nu.Text))
+                   Assert.All(t.Rows.Cast(Of DataRow).Where(Function(r) Not IsDBNull(r("sil"))), Sub(r) Assert.InRange(Math.Abs(CDbl(r("sil"))), 0, s.fy + 0.000001))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub Draw_MN_of_a_T_section_mirrors_the_flange_and_closes_at_Nu()
+        Ui.Run(Sub()
+                   Dim s = Ui.Fresh()
+                   Ui.FillRectangle(s)
+                   Ui.FillT(s, "1005")
+                   ' by hand at Nu: concrete at fcd 239,06 kNm about the pole, bars −61,35 kNm
+                   For Each kappa In {"1", "0,999"}
+                       s.TextBox_k.Text = kappa
+                       If kappa <> "1" Then
+                           s.Button_approccio.PerformClick()
+                           Forms.Elasto_Softening.Button_C.PerformClick()
+                       End If
+                       Dim t = Domain(s)
+                       Dim atNu = t.Rows.Cast(Of DataRow).Where(Function(r) CDbl(r("N")) > 4163.06).ToList()
+                       Assert.NotEmpty(atNu)
+                       Assert.All(atNu, Sub(r) Assert.Equal(177.71, CDbl(r("M")), 1))
+                   Next
+                   s.TextBox_k.Text = "1"
+                   Dim d = Domain(s)
+                   Assert.Equal(-85.0, MomentAt(d, 0, -1), 0)
+                   Assert.Equal(427.29, MomentAt(d, 907.5, 1), 0)
+                   s.Button_T_agg_sez.PerformClick()
+                   Assert.Equal({800.0, 300.0, 150.0}, {s.Bg, s.Bp, s.Hp})
                End Sub)
     End Sub
 

@@ -83,15 +83,7 @@ Public Class MomentCurvatureTests
         Ui.Run(Sub()
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s)
-                   s.TabControl_geometria.SelectedTab = s.TabPage_T
-                   s.TextBox_T_Bg.Text = "800"
-                   s.TextBox_T_Bp.Text = "300"
-                   s.TextBox_T_Hg.Text = "600"
-                   s.TextBox_T_Hp.Text = "150"
-                   s.TextBox_T_cs.Text = "40"
-                   s.TextBox_T_ci.Text = "40"
-                   s.TextBox_T_Asl.Text = "402"
-                   s.TextBox_T_Ail.Text = "1256"
+                   Ui.FillT(s)
                    Dim rows = Diagram(s)
                    AssertBalanced(rows)
                    Assert.All(rows, Sub(r) Assert.Equal(CDbl(r("Cc")), CDbl(r("Cc_S")) + CDbl(r("Cc_I")), 9))

@@ -77,6 +77,19 @@ Friend Module Ui
         s.TextBox_load_ratio.Text = loadRatio
     End Sub
 
+    ''' <summary>The T of the examples on its tab: B 800, b 300, H 600, h 150, covers 40, bars 402 and the given lower area.</summary>
+    Sub FillT(s As RC_ABC.Solutore, Optional lowerArea As String = "1256")
+        s.TabControl_geometria.SelectedTab = s.TabPage_T
+        s.TextBox_T_Bg.Text = "800"
+        s.TextBox_T_Bp.Text = "300"
+        s.TextBox_T_Hg.Text = "600"
+        s.TextBox_T_Hp.Text = "150"
+        s.TextBox_T_cs.Text = "40"
+        s.TextBox_T_ci.Text = "40"
+        s.TextBox_T_Asl.Text = "402"
+        s.TextBox_T_Ail.Text = lowerArea
+    End Sub
+
     Private Sub answerer_Tick(sender As Object, e As EventArgs) Handles answerer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
