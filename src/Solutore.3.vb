@@ -154,6 +154,8 @@ Partial Public Class Solutore
 			snellezza_passostaffe = tr.ReadLine
 
 			tr.Close()
+			' The pole goes back to the mid-height of the section in use.
+			Call CheckBox_polo_CheckedChanged(CheckBox_polo, EventArgs.Empty)
 
 
 		Catch ex As Exception

@@ -14,7 +14,7 @@ Partial Public Class Solutore
         MenuItem_lingua_english.Checked = False
         ' trad = 1 means Italian and trad = 0 means English. Solutore_Load starts with 1.
         trad = 1
-        If file_path <> Nothing Then
+        If file_path = Nothing Then
             Me.Text = "RC_ABC - SenzaTitolo.dmx"
         End If
         MenuItem_file_nuovo.Text = "&Nuovo"
@@ -187,7 +187,7 @@ Partial Public Class Solutore
         MenuItem_lingua_italiano.Checked = False
         MenuItem_lingua_english.Checked = True
         trad = 0
-        If file_path <> Nothing Then
+        If file_path = Nothing Then
             Me.Text = "RC_ABC - Untitled.dmx"
         End If
         MenuItem_file_nuovo.Text = "&New"

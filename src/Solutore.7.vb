@@ -86,7 +86,7 @@ Partial Public Class Solutore
                         ecu = CDbl(TextBox_ecu.Text)
                     End If
                 End If
-            ElseIf CheckBox_ec0.Checked Then
+            ElseIf CheckBox_ecu.Checked Then
                 ecu = CDbl(TextBox_ecu.Text)
             End If
 

@@ -494,7 +494,7 @@ Public Class Tool_Armatura
         '-----------------------------------------------------
         '                Aree barre
         '-----------------------------------------------------
-        Solutore.percentuale = TextBox_a_percentuale.Text
+        Solutore.percentuale = TextBox_percentuale.Text
     End Sub
 
     Private Sub Button_Ail2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Ail2.Click
@@ -506,7 +506,7 @@ Public Class Tool_Armatura
         '-----------------------------------------------------
         '                Aree barre
         '-----------------------------------------------------
-        Solutore.percentuale = TextBox_a_percentuale.Text
+        Solutore.percentuale = TextBox_percentuale.Text
     End Sub
 
 

@@ -299,8 +299,8 @@ Public Class Tool_Ecls
         ElseIf k < 1 And Approccio = "A" Then
             '
             'Start (1/2)*fcd----------------------------------------------------
-            x01 = 0
-            x02 = 0
+            x01 = deformazione_A(0.2)
+            x02 = x01
             If x01 < x02 Then
                 xp1 = x01
             Else
@@ -310,8 +310,8 @@ Public Class Tool_Ecls
             'Stop (1/2)*fcd-----------------------------------------------------
             '
             'Start (13/15)*fcd--------------------------------------------------
-            x01 = 0
-            x02 = 0
+            x01 = deformazione_A(0.4)
+            x02 = x01
             If x01 < x02 Then
                 xp2 = x01
             Else
@@ -481,8 +481,8 @@ Public Class Tool_Ecls
             '
         ElseIf k < 1 And Approccio = "A" Then
             '
-            x01 = 0
-            x02 = 0
+            x01 = deformazione_A(0.5)
+            x02 = x01
             If x01 < x02 Then
                 xp2 = x01
             Else
@@ -540,6 +540,23 @@ Public Class Tool_Ecls
             TextBox_E5.Text = FormatNumber(TextBox_E5.Text, 2)
         End If
     End Sub
+    ''' <summary>
+    ''' Strain between 0 and ec0 where the approach A law (as in Solutore) first reaches frazione·fcd:
+    ''' the first of 100 steps that reaches it, then bisection inside that step.
+    ''' </summary>
+    Private Function deformazione_A(ByVal frazione As Double) As Double
+        Dim legame = Function(x As Double) x * (k * (x - ec0) ^ 2 * ec0 ^ 2 + (x - ecu) * ecu * (ec0 * (3 * ec0 - 2 * ecu) + x * (-2 * ec0 + ecu))) / (ec0 ^ 2 * (ec0 - ecu) ^ 2 * ecu)
+        Dim a As Double = 0, b As Double = ec0
+        For passo As Integer = 1 To 100
+            b = ec0 * passo / 100
+            If legame(b) >= frazione Then Exit For
+            a = b
+        Next
+        For iterazione As Integer = 1 To 60
+            If legame((a + b) / 2) < frazione Then a = (a + b) / 2 Else b = (a + b) / 2
+        Next
+        Return (a + b) / 2
+    End Function
     Private Sub Deformazioni() 'updated
         Try
             ' When fck or k is 0, nothing runs and ec0 and ecu keep their previous values.

@@ -7,6 +7,7 @@ Public Class MainWindowTests
                    Dim s = Ui.Fresh()
                    Ui.FillRectangle(s, "0,2")
                    s.TextBox_T_Bg.Text = "600"
+                   s.TextBox_T_Hg.Text = "600"
                    s.TextBox_T_Hp.Text = "150"
                    s.TextBox_k.Text = "0,8"
                    s.Button_approccio.PerformClick()
@@ -37,6 +38,14 @@ Public Class MainWindowTests
                    Assert.True(s.RadioButton_no.Checked AndAlso s.RadioButton_lisce.Checked AndAlso s.CheckBox_epsm.Checked AndAlso Not s.CheckBox_ec0.Checked)
                    Assert.Equal(1.4, s.gmc)
                    Assert.Equal(16, s.snellezza_diametro)
+                   ' the pole is the mid-height of the section in use, and the title keeps the file
+                   Assert.Equal(250.0, CDbl(s.TextBox_polo.Text))
+                   s.MenuItem_lingua_english.PerformClick()
+                   Assert.Equal("RC_ABC - " & file, s.Text)
+                   s.TabControl_geometria.SelectedTab = s.TabPage_T
+                   Ui.SaveAs = file
+                   s.MenuItem_file_apri.PerformClick()
+                   Assert.Equal(300.0, CDbl(s.TextBox_polo.Text))
                    s.Close()
                End Sub)
         Dim v = Start.Launch(file)

@@ -16,4 +16,20 @@ Public Class ParametersTests
                    Assert.Equal(14.17, s.Chart_legami.Series("Series_Punti_A").Points.Max(Function(p) p.YValues(0)), 2)
                End Sub)
     End Sub
+
+    <Fact>
+    Sub Ticked_strains_are_taken_as_typed_when_k_is_empty()
+        Ui.Run(Sub()
+                   Dim s = Ui.Fresh()
+                   s.CheckBox_ec0.Checked = True
+                   s.TextBox_ec0.Text = "0,002"
+                   s.TextBox_fck.Text = "25"
+                   s.TextBox_fyk.Text = "450"
+                   Assert.Equal({"391,30", "1,197"}, {s.TextBox_fy.Text, s.TextBox_fctd.Text})
+                   s.CheckBox_ec0.Checked = False
+                   s.CheckBox_ecu.Checked = True
+                   s.TextBox_ecu.Text = "0,004"
+                   Assert.Equal(0.004, s.ecu)
+               End Sub)
+    End Sub
 End Class

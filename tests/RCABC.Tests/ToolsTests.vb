@@ -23,6 +23,10 @@ Public Class ToolsTests
                    t.Button_Ail2.PerformClick()
                    Assert.Equal("1.500,000", s.TextBox_R_Ail.Text)
                    Assert.Equal(1500, s.Ail, 3)
+                   t.Close()
+                   s.MenuItem_tool_aree.PerformClick()
+                   t = Forms.Tool_Armatura
+                   Assert.Equal({"1", "1.500,000"}, {t.TextBox_percentuale.Text, t.TextBox_a_percentuale.Text})
                End Sub)
     End Sub
 
@@ -87,6 +91,17 @@ Public Class ToolsTests
                    Assert.Equal("31.475,81", t.TextBox_Entc.Text)
                    Assert.Equal({"14.166,67", "11.822,25", "12.570,06", "12.092,01"}, {t.TextBox_Emod1.Text, t.TextBox_Emod2.Text, t.TextBox_Emod3.Text, t.TextBox_Emod4.Text})
                    Assert.Equal({"2,22", "2,66", "2,50", "2,60"}, {t.TextBox_E1.Text, t.TextBox_E2.Text, t.TextBox_E3.Text, t.TextBox_E4.Text})
+                   t.Close()
+                   s.TextBox_k.Text = "0,85"
+                   For Each approach In {"A", "B", "C"}
+                       s.Button_approccio.PerformClick()
+                       Forms.Elasto_Softening.Controls.Find("Button_" & approach, True).OfType(Of Button).Single().PerformClick()
+                       s.MenuItem_tool_Ecls.PerformClick()
+                       t = Forms.Tool_Ecls
+                       Dim moduli = {t.TextBox_Emod2, t.TextBox_Emod3, t.TextBox_Emod4, t.TextBox_E2, t.TextBox_E3, t.TextBox_E4}.Select(Function(b) CDbl(b.Text))
+                       Assert.All(moduli, Sub(v) Assert.True(v > 0 AndAlso v < 100000.0, approach & ": " & v))
+                       t.Close()
+                   Next
                End Sub)
     End Sub
 
