@@ -26,7 +26,6 @@ Partial Public Class Solutore
         Dim sigma_c As Double
         Dim sigma_s2 As Double
         Dim sigma_s As Double
-        Dim sigma_s1 As Double
         ' Value the softening curve tends to; used only when snellezza is from 8 to 20.
         Dim esilim As Double = Es * eyd * beta2 / snellezza
         Dim Nc As Double
@@ -36,10 +35,8 @@ Partial Public Class Solutore
         Dim esi As Double
         Dim esi2 As Double
         Dim old As Double = 100000000000000000
-        Dim esi1 As Double
         Dim esi1max As Double 'cosideriamo tutta la sezione evidenziata tesa (crescita greca)
 
-        esi1 = ec
         esi = ec
         ' Order matters, because later blocks overwrite sigma_c. Past ecu it keeps this value for
         ' k = 1, and is otherwise 0 unless an Approccio block below applies.
@@ -104,40 +101,6 @@ Partial Public Class Solutore
             End If
         End If
 
-
-        If esi1 > 0 Then
-            If Math.Abs(esi1) > eyd Then
-                sigma_s1 = fy
-            Else
-                sigma_s1 = esi1 * Es
-            End If
-
-        Else
-            If snellezza > 30 Then
-                If Math.Abs(esi1) < scr / Es Then
-                    sigma_s1 = esi1 * Es
-                Else
-                    sigma_s1 = 0
-                End If
-            Else
-
-                If Math.Abs(esi1) > eyd Then
-                    If snellezza < 8 Then
-                        sigma_s1 = -fy
-                    ElseIf snellezza <= 20 Then
-                        If esi1 > -esd Then
-                            sigma_s1 = -fy
-                        Else
-                            sigma_s1 = -(esilim + (fy - esilim) * Math.Exp(-beta1 * (Math.Abs(esi1) / esd - 1)))
-                        End If
-                    Else
-                        sigma_s1 = 0
-                    End If
-                Else
-                    sigma_s1 = esi1 * Es
-                End If
-            End If
-        End If
 
         Ns2 = sigma_s2 * Asl / 1000
         Ns = sigma_s2 * Ail / 1000
