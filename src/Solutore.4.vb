@@ -433,7 +433,8 @@ Partial Public Class Solutore
         sez_T = 0
         sez_circolare = 0
 
-        definizione_parametri()
+        ' With the pole box unticked the pole moves to this section's mid-height; this also reads the parameters.
+        CheckBox_polo_CheckedChanged(CheckBox_polo, EventArgs.Empty)
 
         ' Enter fires whenever focus moves into this page from a control outside it, not only when
         ' coming from the T tab. These values are zeroed on every such entry.
@@ -460,7 +461,7 @@ Partial Public Class Solutore
         sez_rettangolare = 0
         sez_T = 1
         sez_circolare = 0
-        definizione_parametri()
+        CheckBox_polo_CheckedChanged(CheckBox_polo, EventArgs.Empty)
 
         b = 0
         H = 0

@@ -52,6 +52,10 @@ Public Class DomainTests
                    s.TextBox_p.Text = "51"
                    Assert.Equal(even, MomentAt(Domain(s), 0, -1), 0)
                    Assert.InRange(even, -70, -68.5)
+                   ' back from a filled T the pole is the rectangle's mid-height again
+                   Ui.FillT(s)
+                   s.TabControl_geometria.SelectedTab = s.TabPage_rettangolare
+                   Assert.Equal(250.0, CDbl(s.TextBox_polo.Text))
                    s.TextBox_p.Text = "200"
                    s.TextBox_R_cs.Text = "30"
                    s.TextBox_R_ci.Text = "60"
