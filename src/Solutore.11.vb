@@ -8,20 +8,7 @@ Partial Public Class Solutore
         ' Only a return value of 1 counts as missing data; any other value lets the remaining
         ' checks run.
         verifica = verify_mn(verifica)
-        If verifica = 1 Then
-            ' trad = 1 shows the Italian message and 0 the English one; other values show nothing.
-            If trad = 1 Then MsgBox("Inserire dati mancanti")
-            If trad = 0 Then MsgBox("Insert missing data")
-        ElseIf TextBox_fck.Text > 50 AndAlso (Approccio = "A" Or Approccio = "B") Then
-            If trad = 1 Then MsgBox("Per il legame costitutivo scelto fck può essere al massimo 50 MPa")
-            If trad = 0 Then MsgBox("For the selected behavior fck can be at most 50 MPa")
-        ElseIf ecu < ec0 Then
-            If trad = 1 Then
-                MsgBox("La deformazione ultima ecu deve risultare maggiore della deformazione ec0")
-            Else
-                MsgBox("The ultimate strain ecu must to be greater then the strain ec0")
-            End If
-        Else
+        If dati_pronti(verifica) Then
             Call definizione_parametri()
             If sez_rettangolare = 1 Then
                 Call Button_R_agg_sez_Click(sender, e)

@@ -8,15 +8,12 @@ Partial Public Class Solutore
     Private tau_bu_mx As Double
 
     ''' <summary>
-    ''' Moment-curvature diagram. The top-fibre strain εc goes from eps0 to ec0 in TextBox_pe steps,
-    ''' then from ec0 to epsm in TextBox_pp steps; for each εc the neutral-axis depth x balancing Nsd
-    ''' is found from the previous row's depth and the row of the "M-X" table is written. The first
-    ''' point, at eps0, is the uniform strain (χ = 0). Laws and sign rules are those of the M-N domain.
+    ''' Opening checks of the M-X and M-N handlers: missing data (verifica = 1), fck above 50 MPa
+    ''' with approach A or B, ecu below ec0. The first one found is shown and False returned; with none, True.
     ''' </summary>
-    Private Sub Button_disegna_diagramma_mx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_disegna_diagramma_mx.Click
-        Dim verifica As Integer
-        verifica = verify(verifica)
+    Private Function dati_pronti(ByVal verifica As Integer) As Boolean
         If verifica = 1 Then
+            ' trad = 1 shows the Italian message and 0 the English one; other values show nothing.
             If trad = 1 Then MsgBox("Inserire dati mancanti")
             If trad = 0 Then MsgBox("Insert missing data")
         ElseIf TextBox_fck.Text > 50 AndAlso (Approccio = "A" Or Approccio = "B") Then
@@ -29,6 +26,21 @@ Partial Public Class Solutore
                 MsgBox("The ultimate strain ecu must to be greater then the strain ec0")
             End If
         Else
+            Return True
+        End If
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Moment-curvature diagram. The top-fibre strain εc goes from eps0 to ec0 in TextBox_pe steps,
+    ''' then from ec0 to epsm in TextBox_pp steps; for each εc the neutral-axis depth x balancing Nsd
+    ''' is found from the previous row's depth and the row of the "M-X" table is written. The first
+    ''' point, at eps0, is the uniform strain (χ = 0). Laws and sign rules are those of the M-N domain.
+    ''' </summary>
+    Private Sub Button_disegna_diagramma_mx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_disegna_diagramma_mx.Click
+        Dim verifica As Integer
+        verifica = verify(verifica)
+        If dati_pronti(verifica) Then
             Call definizione_parametri()
             If sez_rettangolare = 1 Then
                 Call Button_R_agg_sez_Click(sender, e)
