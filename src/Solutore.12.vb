@@ -39,9 +39,8 @@ Partial Public Class Solutore
         Dim N As Double
         Dim M As Double
 
-        ' Both boxes must be filled. The text is converted implicitly with the current culture, so
-        ' a non-numeric entry throws here.
-        If TextBox_m.Text <> "" And TextBox_n.Text <> "" Then
+        ' Both boxes must hold numbers. The text is converted implicitly with the current culture.
+        If IsNumeric(TextBox_m.Text) And IsNumeric(TextBox_n.Text) Then
             N = TextBox_n.Text
             M = TextBox_m.Text
             ' Clearing first keeps exactly one design point on the series. M goes on the X axis

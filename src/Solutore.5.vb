@@ -204,8 +204,9 @@ Partial Public Class Solutore
             End If
         End If
 
-        ' When the override is ticked, Polo comes from the pole field whatever the height is.
-        If CheckBox_polo.Checked = True Then
+        ' When the override is ticked, Polo comes from the filled pole field whatever the height
+        ' is.
+        If CheckBox_polo.Checked = True And Me.TextBox_polo.Text <> "" Then
             Polo = Me.TextBox_polo.Text
         End If
 
@@ -281,7 +282,7 @@ Partial Public Class Solutore
             End If
         End If
 
-        If CheckBox_polo.Checked = True Then
+        If CheckBox_polo.Checked = True And Me.TextBox_polo.Text <> "" Then
             Polo = Me.TextBox_polo.Text
         End If
 

@@ -924,10 +924,10 @@ Public Class Tool_Armatura
     End Sub
 
     Private Sub DataGridView_armatureEditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles DataGridView_armature.EditingControlShowing
-        ' A handler is added on every EditingControlShowing. '.' becomes ',' whatever
-        ' Solutore.sepnum holds.
+        ' A handler is added on every EditingControlShowing. With Solutore.sepnum = 1 '.' becomes
+        ' ','; with 0 it is left as typed.
         AddHandler e.Control.KeyPress, Sub(s As Object, a As KeyPressEventArgs)
-                                           If a.KeyChar = "."c Then a.KeyChar = ","c
+                                           If Solutore.sepnum = 1 And a.KeyChar = "."c Then a.KeyChar = ","c
                                        End Sub
     End Sub
 

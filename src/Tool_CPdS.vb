@@ -218,7 +218,7 @@ Public Class Tool_CPdS
 
     Private Sub Button_cls_c_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_cls_c.Click
         ' The main window receives the coefficients and fck, not fcd.
-        If TextBox_fck.Text <> "" And TextBox_alfac.Text <> "" And TextBox_gmc.Text <> "" Then
+        If TextBox_fck.Text <> "" And IsNumeric(TextBox_alfac.Text) And IsNumeric(TextBox_gmc.Text) Then
             Solutore.alfac = TextBox_alfac.Text
             Solutore.gmc = TextBox_gmc.Text
             Solutore.TextBox_fck.Text = TextBox_fck.Text
@@ -227,7 +227,7 @@ Public Class Tool_CPdS
     End Sub
 
     Private Sub Button_cls_t_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_cls_t.Click
-        If TextBox_fck.Text <> "" And TextBox_fctm.Text <> "" And TextBox_gmt.Text <> "" Then
+        If TextBox_fck.Text <> "" And IsNumeric(TextBox_alfat.Text) And IsNumeric(TextBox_gmt.Text) Then
             Solutore.alfat = TextBox_alfat.Text
             Solutore.gmt = TextBox_gmt.Text
             ' The value passed is the displayed fctd text, already rounded to two decimals.
@@ -237,9 +237,10 @@ Public Class Tool_CPdS
     End Sub
 
     Private Sub Button_acciaio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_acciaio.Click
-        ' This button makes no empty check before converting and copying the values.
-        Solutore.gms = TextBox_gms.Text
-        Solutore.TextBox_fyk.Text = TextBox_fyk.Text
-        Solutore.definizione_parametri()
+        If TextBox_fyk.Text <> "" And IsNumeric(TextBox_gms.Text) Then
+            Solutore.gms = TextBox_gms.Text
+            Solutore.TextBox_fyk.Text = TextBox_fyk.Text
+            Solutore.definizione_parametri()
+        End If
     End Sub
 End Class

@@ -532,7 +532,7 @@ Public Class Tool_Ecls
         TextBox_E4.Text = FormatNumber(TextBox_E4.Text, 2)
         '
         'Quinto tratto modulo elastico
-        If TextBox_Emod5.Text <> "" Then
+        If IsNumeric(TextBox_Emod5.Text) Then
             ' The ratio uses the Entc of this call, so it follows changes in fck.
             Dim Emod56 As Double 'Temp : Modulo elastico tratto-5
             Emod56 = TextBox_Emod5.Text

@@ -39,6 +39,9 @@ Public Class DomainTests
                    s.Button_visualizza_mn.PerformClick()
                    Dim p = s.Chart_M_N.Series("Series_M_N").Points.Single()
                    Assert.Equal({500, 120.5}, {p.XValue, p.YValues(0)})
+                   s.TextBox_m.Text = "5x"
+                   s.Button_visualizza_mn.PerformClick()
+                   Assert.Equal(500, s.Chart_M_N.Series("Series_M_N").Points.Single().XValue)
                End Sub)
     End Sub
 

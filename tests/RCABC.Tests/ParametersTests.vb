@@ -32,4 +32,19 @@ Public Class ParametersTests
                    Assert.Equal(0.004, s.ecu)
                End Sub)
     End Sub
+
+    <Fact>
+    Sub Ticked_pole_left_empty_keeps_the_pole_when_a_height_changes()
+        Ui.Run(Sub()
+                   Dim s = Ui.Fresh()
+                   Ui.FillRectangle(s)
+                   s.CheckBox_polo.Checked = True
+                   s.TextBox_polo.Text = ""
+                   s.TextBox_R_H.Text = "600"
+                   Assert.Equal(250.0, s.Polo)
+                   Ui.FillT(s)
+                   s.TextBox_T_Hg.Text = "700"
+                   Assert.Equal(250.0, s.Polo)
+               End Sub)
+    End Sub
 End Class

@@ -41,6 +41,14 @@ Public Class ToolsTests
                    Assert.Equal(3, t.armature.Tables("Armature").Rows.Count)
                    t.TextBox_n_barre.Text = "2"
                    Assert.Equal(2, t.armature.Tables("Armature").Rows.Count)
+                   s.MenuItem_SepNum_secondario.PerformClick()
+                   Dim g = t.DataGridView_armature
+                   g.CurrentCell = g(1, 0)
+                   g.BeginEdit(True)
+                   Dim key As New KeyPressEventArgs("."c)
+                   Ui.Raise(g.EditingControl, "OnKeyPress", key)
+                   Assert.Equal("."c, key.KeyChar)
+                   g.EndEdit()
                    t.TextBox_sup.Text = "3"
                    t.TextBox_sup.Text = "2"
                    Assert.Equal({"s1", "s2"}, t.Controls.Cast(Of Control).Select(Function(c) c.Name).Where(Function(n) n.StartsWith("s") AndAlso n.Length = 2).OrderBy(Function(n) n))
@@ -74,6 +82,12 @@ Public Class ToolsTests
                    t.Button_cls_t.PerformClick()
                    Assert.Equal(1.0, s.alfat)
                    Assert.Equal("1,710", s.TextBox_fctd.Text)
+                   t.TextBox_alfat.Text = ""
+                   t.Button_cls_t.PerformClick()
+                   t.TextBox_gms.Text = ""
+                   t.Button_acciaio.PerformClick()
+                   Assert.Equal({1.0, 1.1}, {s.alfat, s.gms})
+                   t.TextBox_gms.Text = "1,1"
                    t.TextBox_fyk.Text = "x"
                    Assert.Equal({"Inserire valori numerici"}, Ui.Messages)
                End Sub)
@@ -91,6 +105,9 @@ Public Class ToolsTests
                    Assert.Equal("31.475,81", t.TextBox_Entc.Text)
                    Assert.Equal({"14.166,67", "11.822,25", "12.570,06", "12.092,01"}, {t.TextBox_Emod1.Text, t.TextBox_Emod2.Text, t.TextBox_Emod3.Text, t.TextBox_Emod4.Text})
                    Assert.Equal({"2,22", "2,66", "2,50", "2,60"}, {t.TextBox_E1.Text, t.TextBox_E2.Text, t.TextBox_E3.Text, t.TextBox_E4.Text})
+                   t.TextBox_Emod5.Text = "x"
+                   t.CheckBox_ec0.Checked = True
+                   Assert.Equal("2,60", t.TextBox_E4.Text)
                    t.Close()
                    s.TextBox_k.Text = "0,85"
                    For Each approach In {"A", "B", "C"}
