@@ -160,6 +160,7 @@ Partial Public Class Solutore
 
 		Catch ex As Exception
 			' A partial read leaves the form holding a mix of old and new values.
+			If tr IsNot Nothing Then tr.Close()
 			MessageBox.Show("Impossibile leggere file dal disco. Original error: " & ex.Message)
 		End Try
 

@@ -51,9 +51,7 @@ Partial Public Class Solutore
                     End If
                 End If
 
-            ElseIf CheckBox_ec0.Checked Then
-                ' With fck empty and the box ticked, an empty ec0 field throws and ends the
-                ' method.
+            ElseIf CheckBox_ec0.Checked And TextBox_ec0.Text <> "" Then
                 ec0 = CDbl(TextBox_ec0.Text)
             End If
 
@@ -86,7 +84,7 @@ Partial Public Class Solutore
                         ecu = CDbl(TextBox_ecu.Text)
                     End If
                 End If
-            ElseIf CheckBox_ecu.Checked Then
+            ElseIf CheckBox_ecu.Checked And TextBox_ecu.Text <> "" Then
                 ecu = CDbl(TextBox_ecu.Text)
             End If
 

@@ -348,9 +348,9 @@ Public Class Tool_Armatura
 
     Private Sub quantiativi_armatura()
         Dim area1, area2, area3, area4, q1, q2, q3, d1, d2, d3 As Double
-        ' A row with an empty field adds 0 to the total, but its own area box keeps the last value
-        ' shown.
-        If TextBox_q1.Text <> "" And TextBox_t1.Text <> "" Then
+        ' A row with an empty or non-numeric field adds 0 to the total, but its own area box keeps
+        ' the last value shown.
+        If IsNumeric(TextBox_q1.Text) And IsNumeric(TextBox_t1.Text) Then
             q1 = TextBox_q1.Text
             d1 = TextBox_t1.Text
             ' n·π·d²/4, so four bars of 16 mm give 804.248 mm².
@@ -358,14 +358,14 @@ Public Class Tool_Armatura
             TextBox_a1.Text = area1
             TextBox_a1.Text = FormatNumber(TextBox_a1.Text, 3)
         End If
-        If TextBox_q2.Text <> "" And TextBox_t2.Text <> "" Then
+        If IsNumeric(TextBox_q2.Text) And IsNumeric(TextBox_t2.Text) Then
             q2 = TextBox_q2.Text
             d2 = TextBox_t2.Text
             area2 = q2 * pi * (d2 ^ 2) / 4
             TextBox_a2.Text = area2
             TextBox_a2.Text = FormatNumber(TextBox_a2.Text, 3)
         End If
-        If TextBox_q3.Text <> "" And TextBox_t3.Text <> "" Then
+        If IsNumeric(TextBox_q3.Text) And IsNumeric(TextBox_t3.Text) Then
             q3 = TextBox_q3.Text
             d3 = TextBox_t3.Text
             area3 = q3 * pi * (d3 ^ 2) / 4
@@ -378,6 +378,8 @@ Public Class Tool_Armatura
             area4 = area1 + area2 + area3
             TextBox_atot.Text = area4
             TextBox_atot.Text = FormatNumber(TextBox_atot.Text, 3)
+        Else
+            TextBox_atot.Text = ""
         End If
 
     End Sub
@@ -396,18 +398,18 @@ Public Class Tool_Armatura
         '-----------------------------------------------------
         '                Aree barre
         '-----------------------------------------------------
-        If TextBox_q1.Text <> "" And TextBox_t1.Text <> "" Then
+        If IsNumeric(TextBox_q1.Text) And IsNumeric(TextBox_t1.Text) Then
             ' Rows with an empty field leave the values already stored in Solutore untouched.
             Solutore.q1 = TextBox_q1.Text
             Solutore.d1 = TextBox_t1.Text
         End If
 
-        If TextBox_q2.Text <> "" And TextBox_t2.Text <> "" Then
+        If IsNumeric(TextBox_q2.Text) And IsNumeric(TextBox_t2.Text) Then
             Solutore.q2 = TextBox_q2.Text
             Solutore.d2 = TextBox_t2.Text
         End If
 
-        If TextBox_q3.Text <> "" And TextBox_t3.Text <> "" Then
+        If IsNumeric(TextBox_q3.Text) And IsNumeric(TextBox_t3.Text) Then
             Solutore.q3 = TextBox_q3.Text
             Solutore.d3 = TextBox_t3.Text
         End If
@@ -426,17 +428,17 @@ Public Class Tool_Armatura
         '-----------------------------------------------------
         '                Aree barre
         '-----------------------------------------------------
-        If TextBox_q1.Text <> "" And TextBox_t1.Text <> "" Then
+        If IsNumeric(TextBox_q1.Text) And IsNumeric(TextBox_t1.Text) Then
             Solutore.q1 = TextBox_q1.Text
             Solutore.d1 = TextBox_t1.Text
         End If
 
-        If TextBox_q2.Text <> "" And TextBox_t2.Text <> "" Then
+        If IsNumeric(TextBox_q2.Text) And IsNumeric(TextBox_t2.Text) Then
             Solutore.q2 = TextBox_q2.Text
             Solutore.d2 = TextBox_t2.Text
         End If
 
-        If TextBox_q3.Text <> "" And TextBox_t3.Text <> "" Then
+        If IsNumeric(TextBox_q3.Text) And IsNumeric(TextBox_t3.Text) Then
             Solutore.q3 = TextBox_q3.Text
             Solutore.d3 = TextBox_t3.Text
         End If
@@ -472,7 +474,7 @@ Public Class Tool_Armatura
     Private Sub percentuale()
         Dim b, H, area, perc As Double
         ' Exits without touching TextBox_a_percentuale, which keeps its last value.
-        If Solutore.TextBox_R_b.Text = "" Or Solutore.TextBox_R_H.Text = "" Or TextBox_percentuale.Text = "" Then
+        If Solutore.TextBox_R_b.Text = "" Or Solutore.TextBox_R_H.Text = "" Or Not IsNumeric(TextBox_percentuale.Text) Then
             Exit Sub
         End If
         b = Solutore.TextBox_R_b.Text
@@ -486,7 +488,7 @@ Public Class Tool_Armatura
     End Sub
 
     Private Sub Button_Asl2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Asl2.Click
-        If TextBox_a_percentuale.Text = "" Then
+        If TextBox_a_percentuale.Text = "" Or Not IsNumeric(TextBox_percentuale.Text) Then
             Exit Sub
         End If
         Solutore.TextBox_R_Asl.Text = TextBox_a_percentuale.Text
@@ -498,7 +500,7 @@ Public Class Tool_Armatura
     End Sub
 
     Private Sub Button_Ail2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Ail2.Click
-        If TextBox_a_percentuale.Text = "" Then
+        If TextBox_a_percentuale.Text = "" Or Not IsNumeric(TextBox_percentuale.Text) Then
             Exit Sub
         End If
         Solutore.TextBox_R_Ail.Text = TextBox_a_percentuale.Text
@@ -778,7 +780,7 @@ Public Class Tool_Armatura
                     ' The bound is evaluated once, before RowCount grows as rows are added, so
                     ' n_armature − RowCount rows are appended.
                     For nr = 0 To n_armature - DataGridView_armature.RowCount - 1
-                        armature.Tables("Armature").Rows.Add(nr + DataGridView_armature.RowCount)
+                        armature.Tables("Armature").Rows.Add(DataGridView_armature.RowCount)
                     Next
                 Else
                     Dim nmax, nr As Integer
