@@ -95,6 +95,8 @@ Public Class DomainTests
                    Dim d = Domain(s)
                    Assert.Equal(-85.0, MomentAt(d, 0, -1), 0)
                    Assert.Equal(427.29, MomentAt(d, 907.5, 1), 0)
+                   s.TextBox_p.Text = "201"
+                   Assert.Equal(-85.0, MomentAt(Domain(s), 0, -1), 0)
                    s.Button_T_agg_sez.PerformClick()
                    Assert.Equal({800.0, 300.0, 150.0}, {s.Bg, s.Bp, s.Hp})
                End Sub)
