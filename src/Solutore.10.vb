@@ -393,6 +393,12 @@ Partial Public Class Solutore
                 TextBox_epsm.BackColor = Color.LightPink
             End If
         End If
+        If CheckBox_polo.Checked = True Then
+            If TextBox_polo.Text = "" Then
+                p = 1
+                TextBox_polo.BackColor = Color.LightPink
+            End If
+        End If
         If TextBox_dmax.Text = "" Then
             p = 1
             TextBox_dmax.BackColor = Color.LightPink

@@ -432,6 +432,9 @@ Partial Public Class Solutore
     End Sub
 
     Private Sub TextBox_polo_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_polo.TextChanged
+        If Me.CheckBox_polo.Checked And Me.TextBox_polo.Text <> "" Then
+            Me.TextBox_polo.BackColor = Color.White
+        End If
         Call definizione_parametri()
     End Sub
 

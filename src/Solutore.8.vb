@@ -111,6 +111,12 @@ Partial Public Class Solutore
                 TextBox_epsm.BackColor = Color.LightPink
             End If
         End If
+        If CheckBox_polo.Checked Then
+            If TextBox_polo.Text = "" Then
+                p = 1
+                TextBox_polo.BackColor = Color.LightPink
+            End If
+        End If
         'controllo materiali acciaio
         If TextBox_dmax.Text = "" Then
             p = 1

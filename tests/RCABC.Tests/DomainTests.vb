@@ -112,6 +112,11 @@ Public Class DomainTests
                    s.Button_disegna_diagramma_mn.PerformClick()
                    Assert.Equal({"Inserire dati mancanti"}, Ui.Messages)
                    Assert.Equal(Color.LightPink, s.TextBox_R_b.BackColor)
+                   s.TextBox_R_b.Text = "300"
+                   s.CheckBox_polo.Checked = True
+                   s.TextBox_polo.Text = ""
+                   s.Button_disegna_diagramma_mn.PerformClick()
+                   Assert.Equal(Color.LightPink, s.TextBox_polo.BackColor)
                End Sub)
     End Sub
 

@@ -110,6 +110,11 @@ Public Class MomentCurvatureTests
                    Assert.Equal({"Inserire dati mancanti"}, Ui.Messages)
                    Assert.Equal(Color.LightPink, s.TextBox_pe.BackColor)
                    Assert.Equal("", s.TextBox_mcr.Text)
+                   s.TextBox_pe.Text = "200"
+                   s.CheckBox_polo.Checked = True
+                   s.TextBox_polo.Text = ""
+                   s.Button_disegna_diagramma_mx.PerformClick()
+                   Assert.Equal(Color.LightPink, s.TextBox_polo.BackColor)
                End Sub)
     End Sub
 
