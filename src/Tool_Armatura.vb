@@ -399,7 +399,7 @@ Public Class Tool_Armatura
         '                Aree barre
         '-----------------------------------------------------
         If IsNumeric(TextBox_q1.Text) And IsNumeric(TextBox_t1.Text) Then
-            ' Rows with an empty field leave the values already stored in Solutore untouched.
+            ' Rows with an empty or non-numeric field leave the values stored in Solutore untouched.
             Solutore.q1 = TextBox_q1.Text
             Solutore.d1 = TextBox_t1.Text
         End If
