@@ -50,9 +50,7 @@ Public Class AboutBox
             Console.WriteLine(ex.NativeErrorCode.ToString())
             Console.WriteLine(ex.StackTrace())
             Console.WriteLine(ex.Source)
-            Dim source_exeption As New Exception
-            source_exeption = ex.GetBaseException()
-            Console.WriteLine(source_exeption.Message)
+            Console.WriteLine(ex.GetBaseException().Message)
         End Try
     End Sub
 
@@ -66,9 +64,7 @@ Public Class AboutBox
             Console.WriteLine(ex.NativeErrorCode.ToString())
             Console.WriteLine(ex.StackTrace())
             Console.WriteLine(ex.Source)
-            Dim source_exeption As New Exception
-            source_exeption = ex.GetBaseException()
-            Console.WriteLine(source_exeption.Message)
+            Console.WriteLine(ex.GetBaseException().Message)
         End Try
     End Sub
 

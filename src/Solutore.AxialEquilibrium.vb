@@ -25,7 +25,6 @@ Partial Public Class Solutore
         Dim residuo As Double
         Dim sigma_c As Double
         Dim sigma_s2 As Double
-        Dim sigma_s As Double
         ' Value the softening curve tends to; used only when snellezza is from 8 to 20.
         Dim esilim As Double = Es * eyd * beta2 / snellezza
         Dim Nc As Double
@@ -33,9 +32,6 @@ Partial Public Class Solutore
         Dim Ns2 As Double
         Dim N As Double
         Dim esi As Double
-        Dim esi2 As Double
-        Dim old As Double = 100000000000000000
-        Dim esi1max As Double 'cosideriamo tutta la sezione evidenziata tesa (crescita greca)
 
         esi = ec
         ' Order matters, because later blocks overwrite sigma_c. Past ecu it keeps this value for

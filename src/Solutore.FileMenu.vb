@@ -424,7 +424,6 @@ Partial Public Class Solutore
 
 			' file_path and the title change before writing, so later saves go to the chosen file.
 			If fd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-				Dim safeName As String = fd.FileName
 				file_path = fd.FileName
 				Me.Text = "RC_ABC - " & file_path
 				save_file()
@@ -455,7 +454,6 @@ Partial Public Class Solutore
 		fd.DefaultExt = "dmx"
 
 		If fd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-			Dim safeName As String = fd.FileName
 			file_path = fd.FileName
 			Me.Text = "RC_ABC - " & file_path
 			save_file()
@@ -480,8 +478,6 @@ Partial Public Class Solutore
 
 	Private Sub MenuItem_pinter_guida_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItem_pinter_guida.Click
 		Guida.Show()
-		Dim winDir As String
-		winDir = System.Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData)
 		If trad = 1 Then
 			' The help page comes from a folder next to the executable, chosen by language.
 			Guida.WebBrowser_guida.Navigate(Application.StartupPath & "\Help_Files\ITA\home.html")

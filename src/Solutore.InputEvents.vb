@@ -599,8 +599,8 @@ Partial Public Class Solutore
 
                 Dim penna_bordi_sezione As Pen 'Dichiaro una variabile
                 Dim penna_barra As Pen 'Dichiaro una variabile
-                Dim w, cy As Single 'Coordinata alto-sx del rettangolo che rappresenta la mia sezione
-                Dim rw, rh As Single 'Altezza e larghezza del rettangolo che rappresenta la mia sezione
+                Dim w As Single 'Coordinata alto-sx del rettangolo che rappresenta la mia sezione
+                Dim rw As Single 'Altezza e larghezza del rettangolo che rappresenta la mia sezione
 
                 Dim d, f As Single
                 Dim margin As Single = 20 'metto 2 cm di margine

@@ -185,8 +185,6 @@ Public Class Tool_Ecls
         Dim x02 As Double 'Temp: Anello 2-x della deformazione traslata
         Dim xp1 As Double 'Temp: Deformazione traslata
         Dim xp2 As Double 'Temp: Deformazione traslata
-        Dim fp1 As Double 'Temp: Tensione deformazione traslata
-        Dim fp2 As Double 'Temp: Tensione deformazione traslata
         '
         'Deformazione e tensione per gli step
         Dim x1 As Double 'Temp: Deformazione
@@ -197,8 +195,6 @@ Public Class Tool_Ecls
         Dim f3 As Double 'Temp: Tensione
         Dim x4 As Double 'Temp: Deformazione
         Dim f4 As Double 'Temp: Tensione
-        Dim x5 As Double 'Temp: Deformazione
-        Dim f5 As Double 'Temp: Tensione
         '
         'Moduli elastici associati agli step-2
         Dim Emod52 As Double 'Temp: Modulo elastico tratto-2
