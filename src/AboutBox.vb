@@ -72,16 +72,16 @@ Public Class AboutBox
         ' Any failure, such as a missing or unreadable notes file, is swallowed, so the click then
         ' shows nothing.
         Try
-            Dim strfilenamerelnot As String
+            Dim note_rilascio As String
             ' Picks the notes file by the same trad rule as traduzione. Both files must sit in the
             ' executable's startup folder.
             If Solutore.trad = 1 Then
-                strfilenamerelnot = My.Computer.FileSystem.ReadAllText(System.Windows.Forms.Application.StartupPath & "\Release_Notes_ITA.txt")
+                note_rilascio = My.Computer.FileSystem.ReadAllText(System.Windows.Forms.Application.StartupPath & "\Release_Notes_ITA.txt")
             Else
-                strfilenamerelnot = My.Computer.FileSystem.ReadAllText(System.Windows.Forms.Application.StartupPath & "\Release_Notes_ENG.txt")
+                note_rilascio = My.Computer.FileSystem.ReadAllText(System.Windows.Forms.Application.StartupPath & "\Release_Notes_ENG.txt")
             End If
             ' Shows the whole file content in a single message box.
-            MsgBox(strfilenamerelnot)
+            MsgBox(note_rilascio)
         Catch ex As System.Exception
             'Stop Messages
         End Try

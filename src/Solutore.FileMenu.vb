@@ -48,14 +48,14 @@ Partial Public Class Solutore
 
 			' An empty line leaves the approach button as it is. Any other value enables it, but
 			' its text changes only for "A", "B" or "C".
-			control_bool = tr.ReadLine
-			If control_bool <> "" Then
+			riga_letta = tr.ReadLine
+			If riga_letta <> "" Then
 				Button_approccio.Enabled = True
-				If control_bool = "A" Then
+				If riga_letta = "A" Then
 					Button_approccio.Text = "A"
-				ElseIf control_bool = "B" Then
+				ElseIf riga_letta = "B" Then
 					Button_approccio.Text = "B"
-				ElseIf control_bool = "C" Then
+				ElseIf riga_letta = "C" Then
 					Button_approccio.Text = "C"
 				End If
 			End If
@@ -63,8 +63,8 @@ Partial Public Class Solutore
 			' Each optional strain takes two lines, a flag then a value, and both are always
 			' consumed so the lines after stay aligned. A flag other than "True" leaves the text
 			' box as it was.
-			control_bool = tr.ReadLine()
-			If control_bool = "True" Then
+			riga_letta = tr.ReadLine()
+			If riga_letta = "True" Then
 				TextBox_ec0.Text = tr.ReadLine()
 				CheckBox_ec0.Checked = True
 			Else
@@ -72,8 +72,8 @@ Partial Public Class Solutore
 				CheckBox_ec0.Checked = False
 			End If
 
-			control_bool = tr.ReadLine()
-			If control_bool = "True" Then
+			riga_letta = tr.ReadLine()
+			If riga_letta = "True" Then
 				TextBox_ecu.Text = tr.ReadLine()
 				CheckBox_ecu.Checked = True
 			Else
@@ -81,8 +81,8 @@ Partial Public Class Solutore
 				CheckBox_ecu.Checked = False
 			End If
 
-			control_bool = tr.ReadLine()
-			If control_bool = "True" Then
+			riga_letta = tr.ReadLine()
+			If riga_letta = "True" Then
 				TextBox_epsm.Text = tr.ReadLine()
 				CheckBox_epsm.Checked = True
 			Else
@@ -91,8 +91,8 @@ Partial Public Class Solutore
 			End If
 
 			' Any value other than "si" selects "no".
-			control_bool = tr.ReadLine()
-			If control_bool = "si" Then
+			riga_letta = tr.ReadLine()
+			If riga_letta = "si" Then
 				RadioButton_si.Checked = True
 				RadioButton_no.Checked = False
 			Else
@@ -107,9 +107,9 @@ Partial Public Class Solutore
 			TextBox_Es.Text = tr.ReadLine()
 			TextBox_euk.Text = tr.ReadLine()
 			TextBox_snellezza.Text = tr.ReadLine()
-			control_bool = tr.ReadLine()
+			riga_letta = tr.ReadLine()
 			' Any value other than "lisce" selects "nervate".
-			If control_bool = "lisce" Then
+			If riga_letta = "lisce" Then
 				RadioButton_lisce.Checked = True
 				RadioButton_nervate.Checked = False
 			Else
@@ -121,8 +121,8 @@ Partial Public Class Solutore
 			tr.ReadLine()
 			' "True" selects the load ratio input and fills only its text box. Otherwise the next
 			' line goes to Nsd.
-			control_bool = tr.ReadLine()
-			If control_bool = "True" Then
+			riga_letta = tr.ReadLine()
+			If riga_letta = "True" Then
 				RadioButton_loadratio.Checked = True
 				RadioButton_Nsd.Checked = False
 				TextBox_load_ratio.Text = tr.ReadLine()

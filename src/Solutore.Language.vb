@@ -482,7 +482,7 @@ Partial Public Class Solutore
     ''' All four bar-area links open the same default instance of Tool_Armatura. Show on a window
     ''' that is already open does not create a second one.
     ''' </summary>
-    Private Sub Ass1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Label_R_Asl1.LinkClicked
+    Private Sub Label_R_Asl1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Label_R_Asl1.LinkClicked
         Tool_Armatura.Show()
     End Sub
 
@@ -490,7 +490,7 @@ Partial Public Class Solutore
         Tool_Armatura.Show()
     End Sub
 
-    Private Sub Asi1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Label_R_Ail1.LinkClicked
+    Private Sub Label_R_Ail1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Label_R_Ail1.LinkClicked
         Tool_Armatura.Show()
     End Sub
 

@@ -15,13 +15,13 @@ Partial Public Class Solutore
         Dim percorso As String 'maledetto oracolo di Excel
         ' This late-bound instance is started only to read the version number and is closed
         ' straight away. The export itself uses a separate instance.
-        Dim ScopeExc As Object = CreateObject("Excel.Application")
+        Dim xlapp As Object = CreateObject("Excel.Application")
         Dim vers As Integer
-        If Not ScopeExc Is Nothing Then
+        If Not xlapp Is Nothing Then
             'permette di capire dove cercare il file txt
-            vers = Val(ScopeExc.Version) 'numero versione
-            ScopeExc.Quit()
-            ScopeExc = Nothing
+            vers = Val(xlapp.Version) 'numero versione
+            xlapp.Quit()
+            xlapp = Nothing
         Else
             Stop
         End If
@@ -203,7 +203,7 @@ Partial Public Class Solutore
     End Sub
 
     'esporta lista punti txt
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_esporta_punti_mx_txt.Click
+    Private Sub Button_esporta_punti_mx_txt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_esporta_punti_mx_txt.Click
 
         'controllo esistenza soluzione
         If TextBox_mcr.Text = "" Then

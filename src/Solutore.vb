@@ -41,7 +41,7 @@ Partial Public Class Solutore
     ''' </summary>
     Public sepnum As Integer 'variabile utilizzata per il separatore numerico. 1=punto; 2=virgola
     Public file_path As String 'cartella contenente i database
-    Public control_bool As String 'variabile che indica se è stato richiesto di visualizzare una sezione rettangolare oppure circolare
+    Public riga_letta As String 'ultima riga letta dal file di progetto (.dmx)
     Public sez_rettangolare As Integer 'variabile relativa alla sezione rettangolare
     Public sez_T As Integer
     Public sez_circolare As Integer 'variabile relativa alla sezione circolare
