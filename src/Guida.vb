@@ -6,7 +6,7 @@ Public Class Guida
     End Sub
     '---------------------------------------------------------------------------------------------------------------------
 
-    Private Sub Tool_CPdS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Guida_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' traduzione is empty, so this is the only place the title is set.
         If Solutore.trad = 1 Then
             Me.Text = "Guida"

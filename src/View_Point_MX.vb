@@ -137,7 +137,7 @@ Public Class View_Point_MX
     ''' Runs at form Load. The section flags are copied once here, so a later change in Solutore is
     ''' not seen by the checkbox handlers until the form loads again.
     ''' </summary>
-    Private Sub ProgressBar_M_N_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub View_Point_MX_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
         ' The rectangular flag must be set before any section-dependent box is toggled, or those
         ' handlers fall through without touching the grid.
@@ -185,7 +185,7 @@ Public Class View_Point_MX
     ''' this key, Greek letter included, before the box is toggled. Columns(name) returns Nothing
     ''' for an unknown key, and setting Visible on it then throws a NullReferenceException.
     ''' </summary>
-    Private Sub CheckBoxec_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox_ec.CheckedChanged ' Evento su checkbox, se seleziono deformazione cls
+    Private Sub CheckBox_ec_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox_ec.CheckedChanged ' Evento su checkbox, se seleziono deformazione cls
 
         If CheckBox_ec.Checked = True Then ' Se il Checkbox è selezionato
 
